@@ -67,8 +67,8 @@ Public Class Main
 
             Else
                 e.Cancel = True
+                CompleteClose = False
             End If
-            'MsgBoxResult.No causes fall though... (stinking vb.net Sux)
         ElseIf CompleteClose = False Then
             e.Cancel = True
             CompleteClose = False
@@ -171,37 +171,37 @@ Public Class Main
     Private Sub DetectPower()
         Dim PowerCheck As Integer = ps.BatteryLifePercent * 100
         Try
-            ' Bounds are strict on both sides. At exactly 10, 20 … 90, or at 100, no branch
-            ' matches and the previous icon stays.
-            If ps.PowerLineStatus = PowerLineStatus.Offline And PowerCheck < 100 Then
-                If PowerCheck > 90 And PowerCheck < 100 Then
+            ' Each upper bound is inclusive: 91 to 100 shows _100, 81 to 90 shows _90 … 1 to 10
+            ' shows _10.
+            If ps.PowerLineStatus = PowerLineStatus.Offline And PowerCheck <= 100 Then
+                If PowerCheck > 90 And PowerCheck <= 100 Then
                     ToTray.Icon = My.Resources._100
                 End If
-                If PowerCheck > 80 And PowerCheck < 90 Then
+                If PowerCheck > 80 And PowerCheck <= 90 Then
                     ToTray.Icon = My.Resources._90
                 End If
-                If PowerCheck > 70 And PowerCheck < 80 Then
+                If PowerCheck > 70 And PowerCheck <= 80 Then
                     ToTray.Icon = My.Resources._80
                 End If
-                If PowerCheck > 60 And PowerCheck < 70 Then
+                If PowerCheck > 60 And PowerCheck <= 70 Then
                     ToTray.Icon = My.Resources._70
                 End If
-                If PowerCheck > 50 And PowerCheck < 60 Then
+                If PowerCheck > 50 And PowerCheck <= 60 Then
                     ToTray.Icon = My.Resources._60
                 End If
-                If PowerCheck > 40 And PowerCheck < 50 Then
+                If PowerCheck > 40 And PowerCheck <= 50 Then
                     ToTray.Icon = My.Resources._50
                 End If
-                If PowerCheck > 30 And PowerCheck < 40 Then
+                If PowerCheck > 30 And PowerCheck <= 40 Then
                     ToTray.Icon = My.Resources._40
                 End If
-                If PowerCheck > 20 And PowerCheck < 30 Then
+                If PowerCheck > 20 And PowerCheck <= 30 Then
                     ToTray.Icon = My.Resources._30
                 End If
-                If PowerCheck > 10 And PowerCheck < 20 Then
+                If PowerCheck > 10 And PowerCheck <= 20 Then
                     ToTray.Icon = My.Resources._20
                 End If
-                If PowerCheck > 0 And PowerCheck < 10 Then
+                If PowerCheck > 0 And PowerCheck <= 10 Then
                     ToTray.Icon = My.Resources._10
                 End If
                 If PowerCheck = 0 Then
