@@ -1,6 +1,4 @@
 Public Class OptionsTests
-    ReadOnly Key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser
-
     Function Stored(ByVal Name As String) As String
         Return My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\GarviMex\Power Plug", Name, Nothing)
     End Function
@@ -37,12 +35,12 @@ Public Class OptionsTests
         Form.Show()
         Part(Of CheckBox)(Form, "PlayWarningBox").Checked = True
         Part(Of TextBox)(Form, "WarningPathBox").Text = IO.Path.Combine(IO.Path.GetTempPath(), "no-such-sound.wav")
-        ' Answers the refusal's message box once it is up.
+        ' Answers the refusal's message box (a form of its own under Mono) once it is up.
         Dim Answer As New Timer With {.Interval = 200, .Enabled = True}
         Dim Message As String = Nothing
         AddHandler Answer.Tick, Sub()
                                     For Each Open As Form In Application.OpenForms
-                                        If Open IsNot Form Then Message = Open.Text : Open.Close() : Answer.Stop() : Exit For
+                                        If Open.GetType().Name = "MessageBoxForm" Then Message = Open.Text : Open.Close() : Answer.Stop() : Exit For
                                     Next
                                 End Sub
         Click(Form, "SaveBtn")
