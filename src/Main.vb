@@ -8,7 +8,7 @@ Public Class Main
     ''' The four settings are read once, when the form is created, so changes written later take
     ''' effect only after a restart.
     ''' </summary>
-    Dim WarningLevelKey As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\GarviMex\Power Plug", "WarningLevel", "5")
+    Dim WarningLevelKey As String = If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\GarviMex\Power Plug", "WarningLevel", "5"), "5")
     Dim TopLevelKey As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\GarviMex\Power Plug", "TopLevel", "False")
     Dim PlayWarningKey As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\GarviMex\Power Plug", "PlayWarning", "5")
     Dim WarningPathKey As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\GarviMex\Power Plug", "WarningPath", "False")
@@ -131,9 +131,14 @@ Public Class Main
         ToTray.BalloonTipTitle = "Battery Status"
         ToTray.BalloonTipText = "WARNING! Low Battery!"
         ToTray.ShowBalloonTip(10000)
-        ' The sound plays only when the stored value is exactly "True".
-        If PlayWarningKey = "True" Then
-            My.Computer.Audio.Play(WarningPathKey)
+        ' The sound plays only when the stored value is exactly "True" and the file is there; a file
+        ' that can't be played is skipped.
+        If PlayWarningKey = "True" And IO.File.Exists(WarningPathKey) Then
+            Try
+                My.Computer.Audio.Play(WarningPathKey)
+            Catch ex As Exception
+
+            End Try
         End If
     End Sub
     Private Sub ShowStatusCM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowStatusCM.Click
