@@ -5,7 +5,7 @@ Public Class About
         InitializeComponent()
     End Sub
     Private Sub WebLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles WebLink.LinkClicked
-        ' Opens the registry URL read at construction, not the displayed link text.
-        Process.Start(WebPath)
+        ' Opens the registry URL read at construction, or the displayed link text when none is stored.
+        Process.Start(If(WebPath = "", WebLink.Text, WebPath))
     End Sub
 End Class
