@@ -41,9 +41,9 @@ Public Class Main
             ToTray.Text = "Power Plug - Battery Strength:" & BatteryLifePercentBox.Text
         End If
         RegCheck.Enabled = True
-        BattCheck.Enabled = 1
-        LevelMonitor.Enabled = 1
-        TrayTimer.Enabled = 1
+        BattCheck.Enabled = True
+        LevelMonitor.Enabled = True
+        TrayTimer.Enabled = True
         Me.WindowState = FormWindowState.Minimized
         If Me.WindowState = FormWindowState.Minimized Then
             Me.ShowInTaskbar = False
@@ -61,7 +61,7 @@ Public Class Main
         'Cancel Form Close if not a windows close event.
         If e.CloseReason = CloseReason.TaskManagerClosing Or e.CloseReason = CloseReason.WindowsShutDown Then Exit Sub
         If CompleteClose = True Then
-            Dim FCResult As MsgBoxResult = MsgBox("Are you sure you want to exit Power Plug?", 52, Nothing)
+            Dim FCResult As MsgBoxResult = MsgBox("Are you sure you want to exit Power Plug?", MsgBoxStyle.YesNo Or MsgBoxStyle.Exclamation, Nothing)
             If FCResult = MsgBoxResult.Yes Then
                 ToTray.Visible = False
 
@@ -157,7 +157,7 @@ Public Class Main
     End Sub
     Private Sub OkBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkBtn.Click
         Me.Visible = False
-        ToTray.Visible = 1
+        ToTray.Visible = True
         Me.ShowInTaskbar = True
     End Sub
     Private Sub RegCheck_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegCheck.Tick
