@@ -88,7 +88,6 @@ Public Class Main
         ' BatteryLifePercent runs from 0.0 to 1.0. For example, 0.5 becomes "50%". RegCheck's Val
         ' reads this back as 50, stopping at the "%".
         Me.BatteryLifePercentBox.Text = CType(ps.BatteryLifePercent * 100, String) & "%"
-        Dim BatteryLifePercent As TimeSpan = TimeSpan.FromSeconds(ps.BatteryLifeRemaining)
         ' BatteryLifeRemaining is in seconds and is not positive when no estimate is available.
         If ps.BatteryLifeRemaining > 0 Then
             Dim FindDot As Integer
@@ -100,11 +99,10 @@ Public Class Main
             ' LifeNum is an Integer, so there is no "." and LastIndexOf gives -1. Remove(0, 0)
             ' then keeps the whole string.
             FindDot = SplitNum.LastIndexOf(".")
-            Me.BatteryLifeRemainingBox.Text = CType(SplitNum.Remove(0, FindDot + 1), String) & " Minutes Left"
+            Me.BatteryLifeRemainingBox.Text = SplitNum.Remove(0, FindDot + 1) & " Minutes Left"
         Else
             Me.BatteryLifeRemainingBox.Text = "Unknown"
         End If
-        Dim BatteryFullLifetimeBox As TimeSpan = TimeSpan.FromSeconds(ps.BatteryFullLifetime)
         ' Any status other than Online, including Unknown, shows "Battery".
         Me.PowerSourceBox.Text = IIf(ps.PowerLineStatus = PowerLineStatus.Online, "AC", "Battery")
     End Sub

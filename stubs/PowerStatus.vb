@@ -43,13 +43,6 @@ Public Class PowerStatus
         End Get
     End Property
 
-    ''' <summary>Seconds a full battery lasts at the present drain while discharging, else -1.</summary>
-    Public ReadOnly Property BatteryFullLifetime() As Integer
-        Get
-            Return Seconds("energy_full", "charge_full")
-        End Get
-    End Property
-
     Public ReadOnly Property PowerLineStatus() As PowerLineStatus
         Get
             Dim Mains As String = Supply("Mains")
