@@ -28,7 +28,7 @@ Partial Class Main
         Me.ToTray = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.TrayMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ShowStatusCM = New System.Windows.Forms.ToolStripMenuItem()
-        Me.OptionsC = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OptionsCM = New System.Windows.Forms.ToolStripMenuItem()
         Me.AboutCM = New System.Windows.Forms.ToolStripMenuItem()
         Me.CloseCM = New System.Windows.Forms.ToolStripMenuItem()
         Me.PowerIcons = New System.Windows.Forms.ImageList(Me.components)
@@ -72,7 +72,7 @@ Partial Class Main
         '
         'TrayMenu
         '
-        Me.TrayMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ShowStatusCM, Me.OptionsC, Me.AboutCM, Me.CloseCM})
+        Me.TrayMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ShowStatusCM, Me.OptionsCM, Me.AboutCM, Me.CloseCM})
         Me.TrayMenu.Name = "TrayMenu"
         Me.TrayMenu.Size = New System.Drawing.Size(156, 92)
         '
@@ -83,11 +83,11 @@ Partial Class Main
         Me.ShowStatusCM.Size = New System.Drawing.Size(155, 22)
         Me.ShowStatusCM.Text = "Show Status"
         '
-        'OptionsC
+        'OptionsCM
         '
-        Me.OptionsC.Name = "OptionsC"
-        Me.OptionsC.Size = New System.Drawing.Size(155, 22)
-        Me.OptionsC.Text = "Options"
+        Me.OptionsCM.Name = "OptionsCM"
+        Me.OptionsCM.Size = New System.Drawing.Size(155, 22)
+        Me.OptionsCM.Text = "Options"
         '
         'AboutCM
         '
@@ -258,7 +258,7 @@ Partial Class Main
     Friend WithEvents ToTray As System.Windows.Forms.NotifyIcon
     Friend WithEvents TrayMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents ShowStatusCM As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents OptionsC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionsCM As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AboutCM As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CloseCM As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PowerIcons As System.Windows.Forms.ImageList

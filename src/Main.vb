@@ -106,7 +106,7 @@ Public Class Main
         ' Any status other than Online, including Unknown, shows "Battery".
         Me.PowerSourceBox.Text = IIf(ps.PowerLineStatus = PowerLineStatus.Online, "AC", "Battery")
     End Sub
-    Private Sub refreshPowerButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshPower.Click
+    Private Sub RefreshPower_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshPower.Click
         UpdatePowerInfo()
     End Sub
     Private Sub BattCheck_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BattCheck.Tick
@@ -220,7 +220,7 @@ Public Class Main
     Private Sub LevelMonitor_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LevelMonitor.Tick
         DetectPower()
     End Sub
-    Private Sub OptionsC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionsC.Click
+    Private Sub OptionsCM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionsCM.Click
         Options.Show()
     End Sub
     Private Sub TrayTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrayTimer.Tick
