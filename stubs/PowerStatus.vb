@@ -36,10 +36,20 @@ Public Class PowerStatus
         End Get
     End Property
 
-    ''' <summary>Seconds left while discharging, else -1.</summary>
+    ''' <summary>Seconds left while discharging, else -1: stored energy (µWh) over power (µW), or
+    ''' charge (µAh) over current (µA), is in hours.</summary>
     Public ReadOnly Property BatteryLifeRemaining() As Integer
         Get
-            Return Seconds("energy_now", "charge_now")
+            Dim Battery As String = Supply("Battery")
+            If Battery Is Nothing OrElse Read(Battery, "status") <> "Discharging" Then Return -1
+            Dim Stored As Double = Val(Read(Battery, "energy_now"))
+            Dim Drain As Double = Val(Read(Battery, "power_now"))
+            If Stored = 0 Then
+                Stored = Val(Read(Battery, "charge_now"))
+                Drain = Val(Read(Battery, "current_now"))
+            End If
+            If Stored <= 0 Or Drain <= 0 Then Return -1
+            Return CInt(Stored / Drain * 3600)
         End Get
     End Property
 
@@ -50,20 +60,6 @@ Public Class PowerStatus
             Return IIf(Read(Mains, "online") = "1", PowerLineStatus.Online, PowerLineStatus.Offline)
         End Get
     End Property
-
-    ' Stored energy (µWh) over power (µW), or charge (µAh) over current (µA), is in hours.
-    Private Function Seconds(ByVal EnergyFile As String, ByVal ChargeFile As String) As Integer
-        Dim Battery As String = Supply("Battery")
-        If Battery Is Nothing OrElse Read(Battery, "status") <> "Discharging" Then Return -1
-        Dim Stored As Double = Val(Read(Battery, EnergyFile))
-        Dim Drain As Double = Val(Read(Battery, "power_now"))
-        If Stored = 0 Then
-            Stored = Val(Read(Battery, ChargeFile))
-            Drain = Val(Read(Battery, "current_now"))
-        End If
-        If Stored <= 0 Or Drain <= 0 Then Return -1
-        Return CInt(Stored / Drain * 3600)
-    End Function
 
     ' The first folder whose file "type" reads SupplyType, or Nothing.
     Private Function Supply(ByVal SupplyType As String) As String
